@@ -1,0 +1,44 @@
+Imports TLPlugins
+Imports System.Data.ConstraintException
+Namespace TLUserInterface
+    ''' <summary>
+    ''' Gives add-ons the main form's date, test list and status text through IHost.
+    ''' </summary>
+    Public Class PluginHost
+
+        Implements IHost
+        Public Function GetSelectedDate() As Date Implements TLPlugins.IHost.GetSelectedDate
+            Return frmMain.dtpDate.Value
+        End Function
+
+        Public Function GetTestList() As TLData.TestList Implements TLPlugins.IHost.GetTestList
+            Return frmMain.objTestList 'Get the current test list
+        End Function
+
+        Public Function GetVersion() As System.Version Implements TLPlugins.IHost.GetVersion
+            Return (My.Application.Info.Version) 'Return the current application version
+        End Function
+
+        Public Sub SetSelectedDate(ByVal NewDate As Date) Implements TLPlugins.IHost.SetSelectedDate
+            frmMain.dtpDate.Value = NewDate 'Set the currently selected date
+        End Sub
+
+        Public Sub SetStatusText(ByVal Text As String) Implements TLPlugins.IHost.SetStatusText
+            frmMain.lblPluginStatus.Text = Text 'Update the plugin status text
+        End Sub
+
+        Public Sub SetTestList(ByVal NewTestList As TLData.TestList) Implements TLPlugins.IHost.SetTestList
+            ' Only a Yes result replaces the list. Closing the dialog or any other answer counts
+            ' as refusal.
+            If dlgAllowPluginWarning.ShowDialog = DialogResult.Yes Then
+                'The user approved
+                frmMain.objTestList = NewTestList
+            Else
+                ' A refusal reaches the add-on as a ConstraintException, so callers of SetTestList
+                ' must catch it. The current list stays unchanged.
+                Throw New Data.ConstraintException("User did not approve editing list items.")
+            End If
+
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,62 @@
+Namespace Teachlendar
+Public Class dlgStartOverhoring
+    Private objToetslijst As New ToetSstorage.ToetsList
+    Public WriteOnly Property Toetslijst() As ToetSstorage.ToetsList
+        Set(ByVal value As ToetSstorage.ToetsList)
+            objToetslijst = value
+        End Set
+    End Property
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartGeselecteerd.Click
+        Dim objVak As Object
+        For Each objVak In lstOverhoringen.CheckedItems
+            If System.IO.File.Exists(objToetslijst.ItemByVak(objVak).pad) Then
+                System.Diagnostics.Process.Start(objToetslijst.ItemByVak(objVak).pad)
+            Else
+                MessageBox.Show("Lijst niet gevonden. De overhoring wordt niet gestart.", "Fout", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        Next
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnuleren.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub dlgStartOverhoring_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        My.Forms.frmMain.TopMost = True
+    End Sub
+
+    ''' <summary>
+    ''' Closing is cancelled and the form only hides, so this one instance is reused. Close() in the
+    ''' button handlers therefore just hides it.
+    ''' </summary>
+    Private Sub dlgStartOverhoring_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Me.Hide()
+        e.Cancel = True
+    End Sub
+
+    Public Function INIT() As Boolean
+        lstOverhoringen.Items.Clear()
+        Dim dtmVandaag As Date = Date.Today()
+        For Each objToets As ToetSstorage.Toets In objToetslijst
+            ' Strict "<": with Datum on the 10th and StartVantevoren 3, a subject is listed from
+            ' the 8th on, not on the 7th. Tests whose date has passed stay listed.
+            If objToets.Datum.AddDays(-objToets.StartVantevoren) < dtmVandaag Then
+                lstOverhoringen.Items.Add(objToets.Vak, True)
+            End If
+        Next
+        ' False means nothing is due, so the caller can skip showing the dialog.
+        If lstOverhoringen.Items.Count = 0 Then
+            'Geen toetsen gevonden
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub dlgStartOverhoring_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.TopMost = My.Settings.AlwaysOnTop
+    End Sub
+End Class
+End Namespace
