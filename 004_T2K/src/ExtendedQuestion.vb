@@ -76,14 +76,14 @@ Public Class ExtendedQuestion
     ''' <summary>
     ''' Types not listed below give an empty string.
     ''' </summary>
-    Public Function AnswersToString() As String
+    Public Function AnswersToString() As String Implements TLCore.ITLExtendedQuestion.AnswersToString
         Dim str As String = ""
 
         Select Case QuestionType
             Case TLCore.QuestionType.Normal, TLCore.QuestionType.MapQuiz
 
                 str = GetNormalAnswerString(lstAnswers)
-            Case TLCore.QuestionType.MultipleChoice, TLCore.QuestionType.MultipleChoiceOpp
+            Case TLCore.QuestionType.SingleMultipleChoice, TLCore.QuestionType.MultiMultipleChoice
 
                 str = GetMultipleChoiceAnswerString(lstAnswers)
             Case TLCore.QuestionType.Grammar
@@ -141,7 +141,7 @@ Public Class ExtendedQuestion
         Return str
     End Function
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements TLCore.ITLExtendedQuestion.ToString
         ' Example: "go; walk = went; walked".
         Return QuestionsToString() & " = " & AnswersToString()
     End Function
@@ -192,7 +192,7 @@ Public Class ExtendedQuestion
                 ' written.
                 el.Add(lstExtraAnswerInfo.Keys. _
                     Select(Function(index) New XElement(answername, New XAttribute(idname, index), lstAnswers(index))))
-            Case TLCore.QuestionType.MultipleChoice, TLCore.QuestionType.MultipleChoiceOpp
+            Case TLCore.QuestionType.SingleMultipleChoice, TLCore.QuestionType.MultiMultipleChoice
                 el = New XElement(answersname, New XAttribute(typename, CByte(objQuestionType)))
                 el.Add(lstExtraAnswerInfo.Keys. _
                    Select(Function(index) New XElement(answername, New XAttribute(idname, index), New XAttribute(okname, lstExtraAnswerInfo.Item(index)), lstAnswers(index))))
@@ -259,7 +259,7 @@ Public Class ExtendedQuestion
 
                     ' A missing answers element passes Nothing here and the reader throws.
                     GetNormalAnswers(.Element(XName.Get("answers", "")), antlist, antlistextra)
-                Case TLCore.QuestionType.MultipleChoice, TLCore.QuestionType.MultipleChoiceOpp
+                Case TLCore.QuestionType.SingleMultipleChoice, TLCore.QuestionType.MultiMultipleChoice
                     GetMultipleChoiceAnswers(.Element(XName.Get("answers", "")), antlist, antlistextra)
                 Case TLCore.QuestionType.Grammar
                     GetGrammerAnswers(.Element(XName.Get("answers", "")), antlist, antlistextra)
@@ -301,7 +301,7 @@ Public Class ExtendedQuestion
         extrainfolist.Clear()
         ' Takes every child element, whatever its name. Indices follow document order.
         For i As Integer = 0 To AnswersElement.Elements.Count - 1 Step 1
-            Dim xe As XElement = AnswersElement.Elements(i)
+            Dim xe As XElement = AnswersElement.Elements.ElementAt(i)
             answerlist.Add(xe.Value)
             ' Adds an empty entry so that ToXElement, which walks these keys, still writes this
             ' answer.
@@ -315,7 +315,7 @@ Public Class ExtendedQuestion
         answerlist.Clear()
         extrainfolist.Clear()
         For i As Integer = 0 To AnswersElement.Elements.Count - 1 Step 1
-            Dim xe As XElement = AnswersElement.Elements(i)
+            Dim xe As XElement = AnswersElement.Elements.ElementAt(i)
             answerlist.Add(xe.Value)
             ' The ok attribute is kept as text; a missing attribute is stored as Nothing.
             extrainfolist.Add(i, My.InternalXmlHelper.AttributeValue(xe, okname))
@@ -328,7 +328,7 @@ Public Class ExtendedQuestion
         answerlist.Clear()
         extrainfolist.Clear()
         For i As Integer = 0 To AnswersElement.Elements.Count - 1 Step 1
-            Dim xe As XElement = AnswersElement.Elements(i)
+            Dim xe As XElement = AnswersElement.Elements.ElementAt(i)
             answerlist.Add(xe.Value)
             ' The label is the grammar form shown before "=" in GetGrammarAnswerString.
             extrainfolist.Add(i, My.InternalXmlHelper.AttributeValue(xe, labelname))
@@ -353,7 +353,7 @@ Public Class ExtendedQuestion
     ''' An empty question list throws at Remove. Example: {"go","walk"} gives "; go; walk", then
     ''' "go; walk".
     ''' </summary>
-    Public Function QuestionsToString() As String
+    Public Function QuestionsToString() As String Implements TLCore.ITLExtendedQuestion.QuestionsToString
         Dim str As String = ""
         For Each q As String In lstQuestions
             str &= "; " & q

@@ -12,7 +12,7 @@ Public Class ExtendedQuestionList
     ''' <summary>
     ''' Same layout as SimpleQuestionList. Repeated calls append to the existing list.
     ''' </summary>
-    Public Sub Initialize(ByVal Location As String)
+    Public Sub Initialize(ByVal Location As String) Implements TLCore.ITLQuestionList(Of T2K.ExtendedQuestion).Initialize
         Dim xdoc As XDocument
         Dim ns As XNamespace = ""
         Dim rootname As XName = ns.GetName("message_data")

@@ -10,7 +10,7 @@ Public Class ListFileType
     Private _Version As String = ""
     Private _Description As String = ""
 
-    Public ReadOnly Property Extension() As String Implements TLCore.ITLFileType.Extension
+    Public ReadOnly Property Extension() As String Implements TLCore.ITLListFileType.Extension
         Get
             Return ".t2k"
         End Get
@@ -67,7 +67,7 @@ Public Class ListFileType
 
     End Sub
 
-    Public ReadOnly Property IsAdvancedFileType() As Boolean Implements TLCore.ITLFileType.IsAdvancedFileType
+    Public ReadOnly Property IsAdvancedFileType() As Boolean Implements TLCore.ITLListFileType.IsAdvancedFileType
         Get
             Return True
         End Get
@@ -119,7 +119,7 @@ Public Class ListFileType
         Doc.Save(Location)
     End Sub
 
-    Public ReadOnly Property ApplicationName() As String Implements TLCore.ITLFileType.ApplicationName
+    Public ReadOnly Property ApplicationName() As String Implements TLCore.ITLListFileType.ApplicationName
         Get
             Return "Teach2000"
         End Get

@@ -39,7 +39,7 @@ Public Class SimpleQuestion
     ''' Joins the answers with "; ", then cuts the leading separator, so {"a", "b"} gives "a; b" and
     ''' an empty list gives "".
     ''' </summary>
-    Function AnswersToString() As String
+    Function AnswersToString() As String Implements TLCore.ITLSimpleQuestion.AnswersToString
         Dim ReturnValue As String = ""
 
         For Each A As String In lstAnswers
@@ -60,7 +60,7 @@ Public Class SimpleQuestion
     End Property
 
 
-    Function QuestionsToString() As String
+    Function QuestionsToString() As String Implements TLCore.ITLSimpleQuestion.QuestionsToString
         Dim ReturnValue As String = ""
 
         For Each Q As String In lstQuestions
@@ -74,7 +74,7 @@ Public Class SimpleQuestion
     ''' <summary>
     ''' A card with questions {"q1", "q2"} and answer {"a"} reads "q1; q2 = a".
     ''' </summary>
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements TLCore.ITLSimpleQuestion.ToString
         Return QuestionsToString() & " = " & AnswersToString()
     End Function
 End Class

@@ -10,7 +10,7 @@ Public Class SimpleQuestionList
     ''' <summary>
     ''' Items are appended, so calling this twice on one list duplicates its questions.
     ''' </summary>
-    Public Sub Initialize(ByVal TestListLocation As String)
+    Public Sub Initialize(ByVal TestListLocation As String) Implements TLCore.ITLQuestionList(Of T2K.SimpleQuestion).Initialize
 
         Dim xdoc As XDocument
         Dim ns As XNamespace = ""

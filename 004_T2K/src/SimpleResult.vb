@@ -27,7 +27,7 @@ Public Class SimpleResult
     ''' <summary>
     ''' Pads to two digits: 7 gives "07", 12 gives "12".
     ''' </summary>
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements TLCore.ITLSimpleResult.ToString
         If _Result >= 10 Then Return _Result
         Return "0" & _Result
     End Function

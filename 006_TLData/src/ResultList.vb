@@ -1,4 +1,3 @@
-Imports TLCore.ITLSimpleResult
 Imports TLData.Plugins
 Imports TLCore
 Imports System.IO

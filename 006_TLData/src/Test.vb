@@ -91,11 +91,11 @@ Public Class Test
     ''' </summary>
     Public Function GetSmallListPath([Date] As DateTime) As String
         Dim FileType As ITLListFileType = FileTypeContainer.GetITLListFileType(System.IO.Path.GetExtension(_Path))
-        Dim a() As Integer = GetNumbers(FileType, [Date])
-        Dim newFilePath As String = System.IO.Path.GetTempFileName & FileType.Extension
         ' The add-in instance is shared through FileTypeContainer, so Initialize here replaces
         ' whatever file it held before.
         FileType.Initialize(_Path)
+        Dim a() As Integer = GetNumbers(FileType, [Date])
+        Dim newFilePath As String = System.IO.Path.GetTempFileName & FileType.Extension
         FileType.WriteToFile(newFilePath, a)
         Return newFilePath
     End Function

@@ -1,0 +1,7 @@
+''' <summary>
+''' One stored result of a list: the grade and when it was made.
+''' </summary>
+Public Structure Result
+    Public Result As Integer
+    Public [Date] As Date
+End Structure
