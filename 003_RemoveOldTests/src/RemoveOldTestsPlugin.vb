@@ -99,11 +99,11 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
                     DateDelete = True
                 Case DatesOption.Today
                     ' Strictly earlier than today, so tests dated today are kept.
-                    If test.TestDate.Date < Date.Today.Date Then
+                    If test.Date.Date < Date.Today.Date Then
                         DateDelete = True
                     End If
                 Case DatesOption.Custom
-                    If test.TestDate.Date < .DatesCustomValue.Date Then
+                    If test.Date.Date < .DatesCustomValue.Date Then
                         DateDelete = True
                     End If
             End Select

@@ -7,8 +7,17 @@ Namespace TLUserInterface
     Public Class PluginHost
 
         Implements IHost
+
+        Public Event TestListInitialized(ByVal sender As Object, ByVal e As TestListEventArgs) Implements TLPlugins.IHost.TestListInitialized
+
+        ''' <summary>
+        ''' Adds a plug-in's menu to the main window's context menu.
+        ''' </summary>
+        Public Sub AddMenu(ByVal Menu As ToolStripMenuItem) Implements TLPlugins.IHost.AddMenu
+            frmMain.mnuMain.Items.Add(Menu)
+        End Sub
         Public Function GetSelectedDate() As Date Implements TLPlugins.IHost.GetSelectedDate
-            Return frmMain.dtpDate.Value
+            Return frmMain.clnCalendar.SelectionStart
         End Function
 
         Public Function GetTestList() As TLData.TestList Implements TLPlugins.IHost.GetTestList
@@ -20,7 +29,7 @@ Namespace TLUserInterface
         End Function
 
         Public Sub SetSelectedDate(ByVal NewDate As Date) Implements TLPlugins.IHost.SetSelectedDate
-            frmMain.dtpDate.Value = NewDate 'Set the currently selected date
+            frmMain.clnCalendar.SetDate(NewDate) 'Set the currently selected date
         End Sub
 
         Public Sub SetStatusText(ByVal Text As String) Implements TLPlugins.IHost.SetStatusText

@@ -28,7 +28,7 @@ Public Class dlgTestDetails
         ' With no Test, the designer placeholder texts stay visible.
         If Not _Test Is Nothing Then
             Me.lblVak.Text = _Test.Subject
-            Me.lblDatum.Text = _Test.TestDate.ToLongDateString
+            Me.lblDatum.Text = _Test.Date.ToLongDateString
             Me.txtBeschrijving.Text = _Test.Description
 
             If IO.File.Exists(_Test.Path) Then

@@ -29,7 +29,7 @@ Public Class dlgAddToets
     Private Sub dlgAddToets_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Setting Value throws if the saved number lies outside 1 to 100, the control's Minimum
         ' and default Maximum.
-        Me.nudStartVanTevoren.Value = My.Settings.StartBefore
+        Me.nudStartVanTevoren.Value = My.Settings.StartTesting
         Me.txtLijstPad.Text = ""
         Me.txtVak.Text = ""
         ' Replaces the designer's TopMost = True with the saved choice.

@@ -1,16 +1,16 @@
 Namespace Teachlendar
 Public Class dlgStartOverhoring
-    Private objToetslijst As New ToetSstorage.ToetsList
-    Public WriteOnly Property Toetslijst() As ToetSstorage.ToetsList
-        Set(ByVal value As ToetSstorage.ToetsList)
+    Private objToetslijst As New TLData.TestList
+    Public WriteOnly Property Toetslijst() As TLData.TestList
+        Set(ByVal value As TLData.TestList)
             objToetslijst = value
         End Set
     End Property
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartGeselecteerd.Click
         Dim objVak As Object
         For Each objVak In lstOverhoringen.CheckedItems
-            If System.IO.File.Exists(objToetslijst.ItemByVak(objVak).pad) Then
-                System.Diagnostics.Process.Start(objToetslijst.ItemByVak(objVak).pad)
+            If System.IO.File.Exists(objToetslijst.Find(Function(t) t.Subject = objVak).Path) Then
+                System.Diagnostics.Process.Start(objToetslijst.Find(Function(t) t.Subject = objVak).Path)
             Else
                 MessageBox.Show("Lijst niet gevonden. De overhoring wordt niet gestart.", "Fout", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -40,11 +40,11 @@ Public Class dlgStartOverhoring
     Public Function INIT() As Boolean
         lstOverhoringen.Items.Clear()
         Dim dtmVandaag As Date = Date.Today()
-        For Each objToets As ToetSstorage.Toets In objToetslijst
-            ' Strict "<": with Datum on the 10th and StartVantevoren 3, a subject is listed from
+        For Each objToets As TLData.Test In objToetslijst
+            ' Strict "<": with Date on the 10th and StartTesting 3, a subject is listed from
             ' the 8th on, not on the 7th. Tests whose date has passed stay listed.
-            If objToets.Datum.AddDays(-objToets.StartVantevoren) < dtmVandaag Then
-                lstOverhoringen.Items.Add(objToets.Vak, True)
+            If objToets.Date.AddDays(-objToets.StartTesting) < dtmVandaag Then
+                lstOverhoringen.Items.Add(objToets.Subject, True)
             End If
         Next
         ' False means nothing is due, so the caller can skip showing the dialog.

@@ -46,6 +46,7 @@ Partial Class frmMain
         Me.mnuMainClose = New System.Windows.Forms.ToolStripMenuItem
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.imlOverhoringen = New System.Windows.Forms.ImageList(Me.components)
+        Me.lblPluginStatus = New System.Windows.Forms.Label
         Me.pnlInfo.SuspendLayout()
         Me.mnuTray.SuspendLayout()
         Me.mnuMain.SuspendLayout()
@@ -263,6 +264,15 @@ Partial Class frmMain
         Me.imlOverhoringen.TransparentColor = System.Drawing.Color.Transparent
         Me.imlOverhoringen.Images.SetKeyName(0, "book_open.png")
         '
+        'lblPluginStatus
+        '
+        Me.lblPluginStatus.AutoSize = True
+        Me.lblPluginStatus.BackColor = System.Drawing.Color.Transparent
+        Me.lblPluginStatus.Location = New System.Drawing.Point(130, 16)
+        Me.lblPluginStatus.Name = "lblPluginStatus"
+        Me.lblPluginStatus.Size = New System.Drawing.Size(0, 13)
+        Me.lblPluginStatus.TabIndex = 7
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -272,6 +282,7 @@ Partial Class frmMain
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ClientSize = New System.Drawing.Size(356, 208)
         Me.ContextMenuStrip = Me.mnuMain
+        Me.Controls.Add(Me.lblPluginStatus)
         Me.Controls.Add(Me.btnMinimize)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.PictureBox1)
@@ -316,6 +327,7 @@ Partial Class frmMain
     Friend WithEvents clmVak As System.Windows.Forms.ColumnHeader
     Friend WithEvents Beschrijving As System.Windows.Forms.ColumnHeader
     Friend WithEvents imlOverhoringen As System.Windows.Forms.ImageList
+    Friend WithEvents lblPluginStatus As System.Windows.Forms.Label
 
 End Class
 End Namespace

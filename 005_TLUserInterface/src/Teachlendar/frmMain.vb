@@ -6,7 +6,9 @@ Namespace Teachlendar
 ''' tests, and loads them from calendar.xml at start and writes them back on close.
 ''' </summary>
 Public Class frmMain
-    Dim Toetslijst As New ToetSstorage.ToetsList
+    Dim Toetslijst As New TLData.TestList
+    ' Part lists written for a test, by test ID (dlgStartTest).
+    Friend lstSmallLists As New Dictionary(Of String, String)
 
     Public Sub New()
         InitializeComponent()
@@ -24,9 +26,9 @@ Public Class frmMain
     Private Sub InitializeOverhoringLijst()
         Dim item As ListViewItem
         lstOverhoringen.Items.Clear()
-        For Each i As ToetSstorage.Toets In Toetslijst.ItemsByDatum(clnCalendar.SelectionStart)
-            item = New ListViewItem(i.Vak, 0)
-            item.SubItems.Add(i.Beschrijving)
+        For Each i As TLData.Test In Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
+            item = New ListViewItem(i.Subject, 0)
+            item.SubItems.Add(i.Description)
             lstOverhoringen.Items.Add(item)
         Next
         If lstOverhoringen.Items.Count = 0 Then
@@ -37,6 +39,7 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        TLData.Plugins.FileTypeContainer.InitFiletypes(IO.Path.Combine(Application.StartupPath, "Filetypes"))
         Me.BackColor = My.Settings.BackColor
 
         'Standaard op vandaag zetten
@@ -81,22 +84,17 @@ Public Class frmMain
                     Dim StrNaam As String = .Name
                     Select Case StrNaam
                         Case "vak"
-                            .Read()
-                            vak = .Value
+                            vak = .ReadString()
                         Case "datum"
-                            .Read()
-                            datum = CDate(.Value)
+                            datum = CDate(.ReadString())
                         Case "startoverhoren"
-                            .Read()
-                            begin = CInt(.Value)
+                            begin = CInt(.ReadString())
                         Case "beschrijving"
-                            .Read()
-                            beschrijving = .Value
+                            beschrijving = .ReadString()
                         Case "padlijst"
-                            .Read()
-                            pad = .Value
+                            pad = .ReadString()
                             'Toets definieren, wanneer deze aan onze lijst wordt toegevoegd.
-                            Toetslijst.Add(New ToetSstorage.Toets(vak, datum, begin, pad, beschrijving))
+                            Toetslijst.Add(New TLData.Test(datum, vak, beschrijving, begin, pad, My.Settings.TestType))
                     End Select
                 End If
             Loop
@@ -104,17 +102,11 @@ Public Class frmMain
         End With
 
         'Alle toetsen wissen, die eerder zijn dan vandaag
-        For Each i As ToetSstorage.Toets In Toetslijst.ItemsByDatum(Date.Today)
+        For Each i As TLData.Test In Toetslijst.FindAll(Function(t) t.Date < Date.Today)
             Toetslijst.Remove(i)
         Next
 
-        For Each i As ToetSstorage.Toets In Toetslijst
-            clnCalendar.AddBoldedDate(i.Datum)
-        Next
-        ' Bold dates added with AddBoldedDate are only drawn after UpdateBoldedDates.
-        clnCalendar.UpdateBoldedDates()
-
-        InitializeOverhoringLijst()
+        ShowTestList()
 
         ' The form starts fully transparent; Shown fades it in up to Transparantie, or keeps it
         ' hidden when started with -startwithwin.
@@ -165,6 +157,30 @@ Public Class frmMain
         Me.Location = New Point(My.Settings.Position_X, My.Settings.Position_Y)
     End Sub
 
+    ''' <summary>
+    ''' The test list; a list set here (by a plug-in) shows at once in the calendar and the day list.
+    ''' </summary>
+    Friend Property objTestList() As TLData.TestList
+        Get
+            Return Toetslijst
+        End Get
+        Set(ByVal value As TLData.TestList)
+            Toetslijst = value
+            clnCalendar.RemoveAllBoldedDates()
+            ShowTestList()
+        End Set
+    End Property
+
+    Private Sub ShowTestList()
+        For Each i As TLData.Test In Toetslijst
+            clnCalendar.AddBoldedDate(i.Date)
+        Next
+        ' Bold dates added with AddBoldedDate are only drawn after UpdateBoldedDates.
+        clnCalendar.UpdateBoldedDates()
+
+        InitializeOverhoringLijst()
+    End Sub
+
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'XML netjes wegschrijven. :D
         'Dit bestand komt te staan in de uitvoer-map van Teachlendar
@@ -174,15 +190,15 @@ Public Class frmMain
             .WriteStartDocument()
             .WriteStartElement("teachlendar")
             'Doorloop de lijst met toetsen en zet ze stuk-voor-stuk in een XML
-            For Each i As ToetSstorage.Toets In Toetslijst
+            For Each i As TLData.Test In Toetslijst
                 .WriteStartElement("toets")
-                    .WriteElementString("vak", i.Vak)
+                    .WriteElementString("vak", i.Subject)
                     ' Elements are written in the same order the loader expects, with padlijst
                     ' last.
-                    .WriteElementString("datum", i.Datum)
-                    .WriteElementString("startoverhoren", i.StartVantevoren)
-                    .WriteElementString("beschrijving", i.Beschrijving)
-                    .WriteElementString("padlijst", i.Pad)
+                    .WriteElementString("datum", i.Date)
+                    .WriteElementString("startoverhoren", i.StartTesting)
+                    .WriteElementString("beschrijving", i.Description)
+                    .WriteElementString("padlijst", i.Path)
                 .WriteEndElement()
             Next
             .WriteEndElement()
@@ -229,7 +245,7 @@ Public Class frmMain
             With dlgAddToets
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The date comes from the calendar selection, not from the dialog.
-                    Dim toevoegen As New ToetSstorage.Toets(.Vak, clnCalendar.SelectionStart, .StartBefore, .Pad, .Beschrijving)
+                    Dim toevoegen As New TLData.Test(clnCalendar.SelectionStart, .Vak, .Beschrijving, .StartBefore, .Pad, My.Settings.TestType)
                     Toetslijst.Add(toevoegen)
                     clnCalendar.AddBoldedDate(clnCalendar.SelectionStart)
                     clnCalendar.UpdateBoldedDates()
@@ -248,20 +264,20 @@ Public Class frmMain
                 End If
             End With
         Else
-            Dim toevoegen As Collection
-            toevoegen = New Collection
-            toevoegen = Toetslijst.ItemsByDatum(clnCalendar.SelectionStart)
+            Dim toevoegen As TLData.TestList
+            toevoegen = New TLData.TestList
+            toevoegen = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
 
             ' Tests are matched on subject only, so every test that day with the selected subject
             ' is removed.
-            For Each i As ToetSstorage.Toets In toevoegen
-                If i.Vak = lstOverhoringen.SelectedItems(0).Text Then
+            For Each i As TLData.Test In toevoegen
+                If i.Subject = lstOverhoringen.SelectedItems(0).Text Then
                     Toetslijst.Remove(i)
                 End If
             Next
 
             lstOverhoringen.Items.Remove(lstOverhoringen.SelectedItems(0))
-            toevoegen = Toetslijst.ItemsByDatum(clnCalendar.SelectionStart)
+            toevoegen = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
             ' The bold mark goes only when no test is left on that day.
             If toevoegen.Count = 0 Then
                 clnCalendar.RemoveBoldedDate(clnCalendar.SelectionStart)
@@ -280,6 +296,10 @@ Public Class frmMain
     End Sub
 
     Private mouseOffset As Point
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouseOffset = New Point(-e.X, -e.Y)
+    End Sub
+
     Private Sub frmMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim mousePos As Point = MousePosition
@@ -319,13 +339,14 @@ Public Class frmMain
 
     Private Sub btnOverhoren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOverhoren.Click
         If lstOverhoringen.SelectedItems.Count = 0 Then Exit Sub
-        Dim lijst As Collection = Toetslijst.ItemsByDatum(clnCalendar.SelectionStart)
-        For Each i As ToetSstorage.Toets In lijst
-            If i.Vak = lstOverhoringen.SelectedItems(0).Text Then
-                If IO.File.Exists(i.Pad) Then
-                    ' The first test with the selected subject wins; its list file opens with its
-                    ' associated program and the window then hides.
-                    Process.Start(i.Pad)
+        Dim lijst As TLData.TestList = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
+        For Each i As TLData.Test In lijst
+            If i.Subject = lstOverhoringen.SelectedItems(0).Text Then
+                If IO.File.Exists(i.Path) Then
+                    ' The first test with the selected subject wins; dlgStartTest starts its list,
+                    ' whole or in part, and the window then hides.
+                    Dim dlg As New dlgStartTest With {.Test = i}
+                    dlg.ShowDialog()
                     btnMinimize_Click("", EventArgs.Empty)
                     Exit Sub
                 Else
