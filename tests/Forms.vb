@@ -5,18 +5,29 @@
 Public Module Forms
 
     ''' <summary>
-    ''' Runs action on the first modal form of type T (a dialog or message box) as soon as one shows.
+    ''' Runs action on the first modal form of type T (a dialog) as soon as one shows.
     ''' </summary>
     Public Sub WhenShown(Of T As Form)(action As Action(Of T))
-        Dim poll As New Timer With {.Interval = 50}
-        AddHandler poll.Tick, Sub()
-                                  Dim shown As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible And f.Modal)
-                                  If shown Is Nothing Then Exit Sub
-                                  poll.Stop()
-                                  poll.Dispose()
-                                  action(shown)
-                              End Sub
-        poll.Start()
+        Poll(Function(f) TypeOf f Is T, Sub(f) action(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on the next message box (a modal form of the Windows Forms library itself).
+    ''' </summary>
+    Public Sub WhenMessageShown(action As Action(Of Form))
+        Poll(Function(f) f.GetType.Assembly Is GetType(Form).Assembly, action)
+    End Sub
+
+    Private Sub Poll(match As Func(Of Form, Boolean), action As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim shown As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.Modal AndAlso match(f))
+                                   If shown Is Nothing Then Exit Sub
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   action(shown)
+                               End Sub
+        timer.Start()
     End Sub
 
     Public Function CalendarFile() As String
@@ -38,7 +49,18 @@ Public Module Forms
     ''' A new main window, loaded and shown.
     ''' </summary>
     Public Function OpenMain() As Teachlendar.frmMain
-        Dim main As New Teachlendar.frmMain
+        Return Show(New Teachlendar.frmMain)
+    End Function
+
+    ''' <summary>
+    ''' The program's own main window (the one PluginHost reaches), loaded with no tests.
+    ''' </summary>
+    Public Function OpenProgramWindow() As Teachlendar.frmMain
+        WriteCalendar()
+        Return Show(Global.My.MyProject.Forms.frmMain)
+    End Function
+
+    Private Function Show(main As Teachlendar.frmMain) As Teachlendar.frmMain
         main.Show()
         Application.DoEvents()
         Return main

@@ -80,10 +80,10 @@ Public Class ProgramTests
         main.clnCalendar.SetDate(day)
 
         Dim caption As String = Nothing
-        WhenShown(Of Form)(Sub(f)
-                               caption = f.Text
-                               f.Close()
-                           End Sub)
+        WhenMessageShown(Sub(f)
+                             caption = f.Text
+                             f.Close()
+                         End Sub)
         main.lstOverhoringen.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Duits").Selected = True
         main.btnOverhoren.PerformClick()
         Assert.Equal("Fout", caption)

@@ -20,8 +20,8 @@ Public Class Plugin
     ''' </summary>
     Friend Shared frmUsersOptions As New UserAccounts.frmUsersOptions
     Friend Shared dlgLogin As New UserAccounts.dlgLogin
-    Friend Shared frmUsers As New UserAccounts.frmUsers
-    Friend Shared frmOptions As New UserAccounts.frmOptions
+    Friend Shared frmUsers As New UserAccounts.frmUsersOptions
+    Friend Shared frmOptions As New UserAccounts.frmUsersOptions
     Friend Shared dlgAbout As New UserAccounts.dlgAbout
 
     ''' <summary>
@@ -115,6 +115,7 @@ Public Class Plugin
     End Sub
 
     Private Sub mnuGebruikers_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        frmUsers.TabControl1.SelectedTab = frmUsers.tabGebruikers
         frmUsers.Show()
     End Sub
 End Class

@@ -11,6 +11,8 @@ Public Class OptionsDialog
         My.Settings.RememberDates = chkRememberDates.Checked
         My.Settings.RememberSubjects = chkRememberSubjects.Checked
         My.Settings.RememberNotes = chkRememberNotes.Checked
+        ' Stored for later starts too, as the other settings dialogs do.
+        My.Settings.Save()
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -13,6 +13,13 @@ Namespace TLUserInterface
         ''' <summary>
         ''' Adds a plug-in's menu to the main window's context menu.
         ''' </summary>
+        ''' <summary>
+        ''' Tells the plug-ins that the program has loaded its test list.
+        ''' </summary>
+        Friend Sub RaiseTestListInitialized()
+            RaiseEvent TestListInitialized(Me, New TestListEventArgs)
+        End Sub
+
         Public Sub AddMenu(ByVal Menu As ToolStripMenuItem) Implements TLPlugins.IHost.AddMenu
             frmMain.mnuMain.Items.Add(Menu)
         End Sub
@@ -21,7 +28,10 @@ Namespace TLUserInterface
         End Function
 
         Public Function GetTestList() As TLData.TestList Implements TLPlugins.IHost.GetTestList
-            Return frmMain.objTestList 'Get the current test list
+            ' A copy, so a plug-in changes the program's list only through SetTestList.
+            Dim objCopy As New TLData.TestList
+            objCopy.AddRange(frmMain.objTestList) 'Get the current test list
+            Return objCopy
         End Function
 
         Public Function GetVersion() As System.Version Implements TLPlugins.IHost.GetVersion

@@ -9,6 +9,8 @@ Public Class frmMain
     Dim Toetslijst As New TLData.TestList
     ' Part lists written for a test, by test ID (dlgStartTest).
     Friend lstSmallLists As New Dictionary(Of String, String)
+    ' The one host every plug-in is handed.
+    Private objPluginHost As New PluginHost
 
     Public Sub New()
         InitializeComponent()
@@ -40,6 +42,7 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         TLData.Plugins.FileTypeContainer.InitFiletypes(IO.Path.Combine(Application.StartupPath, "Filetypes"))
+        LoadPlugins()
         Me.BackColor = My.Settings.BackColor
 
         'Standaard op vandaag zetten
@@ -107,6 +110,7 @@ Public Class frmMain
         Next
 
         ShowTestList()
+        objPluginHost.RaiseTestListInitialized()
 
         ' The form starts fully transparent; Shown fades it in up to Transparantie, or keeps it
         ' hidden when started with -startwithwin.
@@ -170,6 +174,23 @@ Public Class frmMain
             ShowTestList()
         End Set
     End Property
+
+    ''' <summary>
+    ''' Loads the plug-ins in the Plugins folder beside the program and hands each the host; one
+    ''' that asks for it gets an item in the main menu that starts its action.
+    ''' </summary>
+    Private Sub LoadPlugins()
+        Dim objAvailable() As TLData.Plugins.PluginServices.AvailablePlugin = TLData.Plugins.PluginServices.FindPlugins(IO.Path.Combine(Application.StartupPath, "Plugins"), "TLPlugins.IPlugin", ".dll")
+        If objAvailable Is Nothing Then Exit Sub
+        For Each objAvailablePlugin As TLData.Plugins.PluginServices.AvailablePlugin In objAvailable
+            Dim objPlugin As TLPlugins.IPlugin = TLData.Plugins.PluginServices.CreateInstance(objAvailablePlugin)
+            If objPlugin Is Nothing Then Continue For
+            objPlugin.Initialize(objPluginHost)
+            If objPlugin.AddToPluginList Then
+                mnuMain.Items.Add(objPlugin.Name, objPlugin.Icon, Sub() objPlugin.PerformAction())
+            End If
+        Next
+    End Sub
 
     Private Sub ShowTestList()
         For Each i As TLData.Test In Toetslijst
