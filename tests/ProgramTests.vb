@@ -29,6 +29,19 @@ Public Class ProgramTests
             Assert.EndsWith(""" -startwithwin", CStr(run.GetValue("Teachlendar")))
         End Using
         main.Close()
+
+        ' Without the calendar file the program says so and starts with an empty one.
+        File.Delete(CalendarFile)
+        Dim caption As String = Nothing
+        WhenMessageShown(Sub(m)
+                             caption = m.Text
+                             m.Close()
+                         End Sub)
+        main = OpenMain()
+        Assert.Equal("Fout", caption)
+        Assert.Empty(main.objTestList)
+        Assert.Equal("teachlendar", XDocument.Load(CalendarFile).Root.Name.LocalName)
+        main.Close()
     End Sub
 
     <Fact>

@@ -11,18 +11,19 @@ Namespace TLUserInterface
         Public Event TestListInitialized(ByVal sender As Object, ByVal e As TestListEventArgs) Implements TLPlugins.IHost.TestListInitialized
 
         ''' <summary>
-        ''' Adds a plug-in's menu to the main window's context menu.
-        ''' </summary>
-        ''' <summary>
         ''' Tells the plug-ins that the program has loaded its test list.
         ''' </summary>
         Friend Sub RaiseTestListInitialized()
             RaiseEvent TestListInitialized(Me, New TestListEventArgs)
         End Sub
 
+        ''' <summary>
+        ''' Adds a plug-in's menu to the main window's context menu.
+        ''' </summary>
         Public Sub AddMenu(ByVal Menu As ToolStripMenuItem) Implements TLPlugins.IHost.AddMenu
             frmMain.mnuMain.Items.Add(Menu)
         End Sub
+
         Public Function GetSelectedDate() As Date Implements TLPlugins.IHost.GetSelectedDate
             Return frmMain.clnCalendar.SelectionStart
         End Function
