@@ -47,13 +47,16 @@ Public Class LibraryTests
     End Sub
 
     <Theory>
-    <InlineData(TestType.All, -1, "dog; hound|cat|go|Amsterdam")>
-    <InlineData(TestType.EqualParts, -1, "dog; hound|cat")>
-    <InlineData(TestType.EqualParts, 0, "cat|go")>
-    <InlineData(TestType.IncreasingParts, 0, "dog; hound|cat|go")>
-    Public Sub SmallListHoldsTheQuestionsOfTheDay(type As TestType, dayOffset As Integer, expected As String)
+    <InlineData(TestType.All, 1, -1, "dog; hound|cat|go|Amsterdam")>
+    <InlineData(TestType.EqualParts, 1, -1, "dog; hound|cat")>
+    <InlineData(TestType.EqualParts, 1, 0, "cat|go")>
+    <InlineData(TestType.IncreasingParts, 1, 0, "dog; hound|cat|go")>
+    <InlineData(TestType.IncreasingParts, 3, 0, "dog; hound|cat|go|Amsterdam")>
+    <InlineData(TestType.EqualParts, 3, -2, "Amsterdam")>
+    <InlineData(TestType.EqualParts, 3, -4, "dog; hound")>
+    Public Sub SmallListHoldsTheQuestionsOfTheDay(type As TestType, startTesting As Integer, dayOffset As Integer, expected As String)
         Dim testDay As Date = #6/10/2026#
-        Dim t As New Test(testDay, "Biologie", "", 1, ListPath, type)
+        Dim t As New Test(testDay, "Biologie", "", startTesting, ListPath, type)
         Dim smallList As String = t.GetSmallListPath(testDay.AddDays(dayOffset))
 
         Assert.Equal(expected.Split("|"c), New ExtendedQuestionList(smallList).Select(Function(q) q.Question))

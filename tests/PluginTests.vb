@@ -47,7 +47,7 @@ Public Class PluginTests
             host.SetStatusText("Bezig")
             Assert.Equal("Bezig", main.lblPluginStatus.Text)
 
-            Dim replacement As New TestList From {New Test(day, "Engels", "", 3, ListPath, TestType.All)}
+            Dim replacement As New TestList From {New Test(day, "Engels", "", 4, ListPath, TestType.All)}
             WhenShown(Of dlgAllowPluginWarning)(Sub(w) w.DialogResult = DialogResult.No)
             Assert.Throws(Of Data.ConstraintException)(Sub() host.SetTestList(replacement))
             Assert.Empty(host.GetTestList)
@@ -57,6 +57,8 @@ Public Class PluginTests
             Assert.Same(replacement, main.objTestList)
             Assert.Equal("Engels", main.lstOverhoringen.Items(0).Text)
             Assert.Contains(day, main.clnCalendar.BoldedDates)
+            Assert.True(main.mnuMainOverhoringen.Available)
+            Assert.Equal({"Engels"}, Global.My.MyProject.Forms.dlgStartOverhoring.lstOverhoringen.Items.Cast(Of Object).Select(Function(i) i.ToString))
             main.Close()
         Finally
             Directory.Delete(pluginFolder, True)
@@ -151,6 +153,7 @@ Public Class PluginTests
     <Fact>
     Public Sub RemovalOptionsAreStoredAndRemembered()
         Dim main As Teachlendar.frmMain = OpenProgramWindow()
+        RemovalSettings.SubjectsCustomValue = ""
         Dim plugin As New RemoveOldTestsPlugin
         plugin.Initialize(New PluginHost)
         WhenShown(Of SettingsDialog)(Sub(d)
@@ -159,12 +162,14 @@ Public Class PluginTests
                                                                          o.nudAutoRemoveDayCount.Value = 12
                                                                          o.chkRememberSettings.Checked = True
                                                                          o.chkRememberDates.Checked = True
-                                                                         o.chkRememberSubjects.Checked = False
+                                                                         o.chkRememberSubjects.Checked = True
                                                                          o.chkRememberNotes.Checked = False
                                                                          o.OK_Button.PerformClick()
                                                                      End Sub)
                                          d.btnOptions.PerformClick()
-                                         d.rdoAlleData.Checked = True
+                                         d.rdoVanVoorDatum.Checked = True
+                                         d.rdoEenVak.Checked = True
+                                         d.txtVak.Text = "Engels"
                                          AnswerListChange(DialogResult.Yes)
                                          d.btnVerwijderen.PerformClick()
                                      End Sub)
@@ -172,9 +177,11 @@ Public Class PluginTests
         Assert.Equal(12, RemovalSettings.AutoRemoveDayCount)
         Assert.True(RemovalSettings.RememberDates)
 
+        ' The remembered choices survive a restart and show checked.
+        RemovalSettings.Reload()
         Dim remembered As Boolean
         WhenShown(Of SettingsDialog)(Sub(d)
-                                         remembered = d.rdoAlleData.Checked
+                                         remembered = d.rdoVanVoorDatum.Checked And d.rdoEenVak.Checked And d.txtVak.Text = "Engels"
                                          d.btnAnnuleren.PerformClick()
                                      End Sub)
         plugin.PerformAction()
@@ -276,11 +283,20 @@ Public Class PluginTests
         menu.DropDownItems(3).PerformClick()
         Assert.True(message)
 
-        menu.DropDownItems(1).PerformClick()
-        Assert.Same(UserAccounts.Plugin.frmUsers.tabGebruikers, UserAccounts.Plugin.frmUsers.TabControl1.SelectedTab)
-        menu.DropDownItems(4).PerformClick()
+        ' Opties, Gebruikers and Info each open again after they were closed.
+        For Each item As Integer In {0, 1, 4}
+            menu.DropDownItems(item).PerformClick()
+        Next
         Assert.Contains(plugin.Creator, UserAccounts.Plugin.dlgAbout.lblAbout.Text)
         Assert.StartsWith("UserAccounts", UserAccounts.Plugin.dlgAbout.lblAbout.Text)
+        For Each window As Form In {UserAccounts.Plugin.frmOptions, UserAccounts.Plugin.frmUsers, UserAccounts.Plugin.dlgAbout}
+            window.Close()
+        Next
+        For Each item As Integer In {0, 1, 4}
+            menu.DropDownItems(item).PerformClick()
+        Next
+        Assert.True(UserAccounts.Plugin.frmOptions.Visible And UserAccounts.Plugin.dlgAbout.Visible)
+        Assert.Same(UserAccounts.Plugin.frmUsers.tabGebruikers, UserAccounts.Plugin.frmUsers.TabControl1.SelectedTab)
         main.Close()
     End Sub
 End Class

@@ -23,6 +23,15 @@ Public Class ProgramTests
         Assert.Contains(soon, main.clnCalendar.BoldedDates)
         Assert.True(main.mnuMainOverhoringen.Available)
         Assert.Equal({"Engels"}, Global.My.MyProject.Forms.dlgStartOverhoring.lstOverhoringen.Items.Cast(Of Object).Select(Function(i) i.ToString))
+        ' The due-tests dialog gives the main window back after either button, and opens again.
+        WhenShown(Of dlgStartOverhoring)(Sub(d) d.btnAnnuleren.PerformClick())
+        main.mnuMainOverhoringen.PerformClick()
+        WhenShown(Of dlgStartOverhoring)(Sub(d)
+                                             d.lstOverhoringen.SetItemChecked(0, False)
+                                             d.btnStartGeselecteerd.PerformClick()
+                                         End Sub)
+        main.mnuMainOverhoringen.PerformClick()
+        Assert.True(main.Enabled)
 
         Assert.False(Settings.FIRSTSTART)
         Using run As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")

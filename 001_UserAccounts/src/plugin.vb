@@ -15,8 +15,8 @@ Public Class Plugin
     Private Host As TLPlugins.IHost
     Private blnAddToPluginList As Boolean = False
     ''' <summary>
-    ''' These forms are shared by every Plugin instance and created once. Only frmUsersOptions is
-    ''' replaced after disposal, in PerformAction.
+    ''' These forms are shared by every Plugin instance. A shown form that was closed (and so disposed)
+    ''' is replaced before it is shown again.
     ''' </summary>
     Friend Shared frmUsersOptions As New UserAccounts.frmUsersOptions
     Friend Shared dlgLogin As New UserAccounts.dlgLogin
@@ -104,9 +104,15 @@ Public Class Plugin
     End Sub
 
     Private Sub mnuOpties_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If frmOptions.IsDisposed Then
+            frmOptions = New UserAccounts.frmUsersOptions
+        End If
         frmOptions.Show()
     End Sub
     Private Sub mnuInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If dlgAbout.IsDisposed Then
+            dlgAbout = New UserAccounts.dlgAbout
+        End If
         dlgAbout.Show()
     End Sub
 
@@ -115,6 +121,9 @@ Public Class Plugin
     End Sub
 
     Private Sub mnuGebruikers_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If frmUsers.IsDisposed Then
+            frmUsers = New UserAccounts.frmUsersOptions
+        End If
         frmUsers.TabControl1.SelectedTab = frmUsers.tabGebruikers
         frmUsers.Show()
     End Sub

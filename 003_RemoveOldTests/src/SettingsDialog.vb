@@ -147,6 +147,7 @@ Public Class SettingsDialog
             Else
                 My.Settings.NotesCustomValue = Convert.ToInt32(nudLagerDan.Value)
             End If
+            My.Settings.Save()
         Catch ex As Exception
         End Try
 
@@ -257,6 +258,7 @@ Public Class SettingsDialog
                     Case RemoveOldTests.DatesOption.Today
                         rdoVanVoorVandaag.Checked = True
                     Case RemoveOldTests.DatesOption.Custom
+                        rdoVanVoorDatum.Checked = True
                 End Select
             Else
                 rdoVanVoorVandaag.Checked = True
@@ -267,6 +269,7 @@ Public Class SettingsDialog
                     Case RemoveOldTests.SubjectsOption.All
                         rdoAlleVakken.Checked = True
                     Case RemoveOldTests.SubjectsOption.Custom
+                        rdoEenVak.Checked = True
                         txtVak.Text = My.Settings.SubjectsCustomValue
                         chkCaseSensitive.Checked = My.Settings.SubjectsCustomCaseSensitive
                 End Select

@@ -53,9 +53,9 @@ Public Class ExtendedQuestionList
     Friend Function ToFileElement(ByVal Indices() As Integer) As Object
         Dim ns As XNamespace = ""
         Dim itemlistname As XName = ns.GetName("items")
-        ' Nothing selects every question.
+        ' Nothing selects every question; indexes outside the list are left out.
         If Indices Is Nothing Then Return ToFileElement()
-        Dim tmp As New XElement(itemlistname, Indices.Select(Function(index) lstQuestions(index).ToXElement))
+        Dim tmp As New XElement(itemlistname, Indices.Where(Function(index) index >= 0 AndAlso index < lstQuestions.Count).Select(Function(index) lstQuestions(index).ToXElement))
         Return tmp
     End Function
 End Class

@@ -29,10 +29,11 @@ Public Class dlgStartOverhoring
     End Sub
 
     ''' <summary>
-    ''' Closing is cancelled and the form only hides, so this one instance is reused. Close() in the
-    ''' button handlers therefore just hides it.
+    ''' This one instance is reused. Shown modally it is only hidden when it closes, which also gives
+    ''' the owner back; otherwise closing is cancelled and the form only hides.
     ''' </summary>
     Private Sub dlgStartOverhoring_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.Modal Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

@@ -162,7 +162,8 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The test list; a list set here (by a plug-in) shows at once in the calendar and the day list.
+    ''' The test list; a list set here (by a plug-in) shows at once in the calendar, the day list
+    ''' and the due-tests dialog with its menu items.
     ''' </summary>
     Friend Property objTestList() As TLData.TestList
         Get
@@ -172,6 +173,10 @@ Public Class frmMain
             Toetslijst = value
             clnCalendar.RemoveAllBoldedDates()
             ShowTestList()
+            dlgStartOverhoring.Toetslijst = Toetslijst
+            Dim blnOverhoringen As Boolean = dlgStartOverhoring.INIT()
+            mnuTrayOverhoringen.Visible = blnOverhoringen
+            mnuMainOverhoringen.Visible = blnOverhoringen
         End Set
     End Property
 
