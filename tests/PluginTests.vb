@@ -168,6 +168,7 @@ Public Class PluginTests
                                                                      End Sub)
                                          d.btnOptions.PerformClick()
                                          d.rdoVanVoorDatum.Checked = True
+                                         d.dtpVanVoorDatum.Value = Date.Today.AddDays(9)
                                          d.rdoEenVak.Checked = True
                                          d.txtVak.Text = "Engels"
                                          AnswerListChange(DialogResult.Yes)
@@ -181,7 +182,7 @@ Public Class PluginTests
         RemovalSettings.Reload()
         Dim remembered As Boolean
         WhenShown(Of SettingsDialog)(Sub(d)
-                                         remembered = d.rdoVanVoorDatum.Checked And d.rdoEenVak.Checked And d.txtVak.Text = "Engels"
+                                         remembered = d.rdoVanVoorDatum.Checked And d.dtpVanVoorDatum.Value.Date = Date.Today.AddDays(9) And d.rdoEenVak.Checked And d.txtVak.Text = "Engels"
                                          d.btnAnnuleren.PerformClick()
                                      End Sub)
         plugin.PerformAction()

@@ -259,6 +259,7 @@ Public Class SettingsDialog
                         rdoVanVoorVandaag.Checked = True
                     Case RemoveOldTests.DatesOption.Custom
                         rdoVanVoorDatum.Checked = True
+                        dtpVanVoorDatum.Value = My.Settings.DatesCustomValue
                 End Select
             Else
                 rdoVanVoorVandaag.Checked = True
