@@ -35,6 +35,13 @@ Public Class LibraryTests
         Finally
             FileTypeContainer.Filetypes.RemoveAt(FileTypeContainer.Filetypes.Count - 1)
         End Try
+
+        ' A file type that cannot be created is left out, so lookups still answer.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString)
+        Directory.CreateDirectory(folder)
+        File.Copy(GetType(PlainFileType).Assembly.Location, Path.Combine(folder, "Plain.tlft"))
+        FileTypeContainer.InitFiletypes(folder)
+        Assert.Throws(Of FileTypeNotSupportedException)(Function() FileTypeContainer.GetITLListFileType("xyz"))
     End Sub
 
     <Fact>
@@ -53,7 +60,7 @@ Public Class LibraryTests
     <InlineData(TestType.IncreasingParts, 1, 0, "dog; hound|cat|go")>
     <InlineData(TestType.IncreasingParts, 3, 0, "dog; hound|cat|go|Amsterdam")>
     <InlineData(TestType.EqualParts, 3, -2, "Amsterdam")>
-    <InlineData(TestType.EqualParts, 3, -4, "dog; hound")>
+    <InlineData(TestType.EqualParts, 3, -4, "dog; hound|cat|go|Amsterdam")>
     Public Sub SmallListHoldsTheQuestionsOfTheDay(type As TestType, startTesting As Integer, dayOffset As Integer, expected As String)
         Dim testDay As Date = #6/10/2026#
         Dim t As New Test(testDay, "Biologie", "", startTesting, ListPath, type)
@@ -88,6 +95,9 @@ Public Class LibraryTests
         Dim read As TestList = Calendar.XmlToTestList(calendarFile)
         Assert.Equal(list.Select(Function(t) String.Join("|", t.Date, t.Subject, t.Description, t.StartTesting, t.Path, t.TestType)),
                      read.Select(Function(t) String.Join("|", t.Date, t.Subject, t.Description, t.StartTesting, t.Path, t.TestType)))
+        ' A damaged file is reported, not read as an empty list.
+        File.WriteAllText(calendarFile, "<teachlendar><tests>")
+        Assert.Throws(Of System.Xml.XmlException)(Function() Calendar.XmlToTestList(calendarFile))
     End Sub
 
     <Fact>
@@ -98,44 +108,47 @@ Public Class LibraryTests
         Assert.Equal(70, results.LastNote)
         Assert.Contains("cat", New t2kResults(ListPath, 2, False).KnownItems.Keys)
     End Sub
+End Class
 
-    ''' <summary>
-    ''' A file type that offers no extended questions.
-    ''' </summary>
-    Private Class PlainFileType
-        Implements ITLListFileType
-        Public Sub Initialize(Location As String) Implements ITLListFileType.Initialize
-        End Sub
-        Public ReadOnly Property IsAdvancedFileType As Boolean Implements ITLListFileType.IsAdvancedFileType
-            Get
-                Return False
-            End Get
-        End Property
-        Public ReadOnly Property Extension As String Implements ITLListFileType.Extension
-            Get
-                Return "plain"
-            End Get
-        End Property
-        Public ReadOnly Property ApplicationName As String Implements ITLListFileType.ApplicationName
-            Get
-                Return ""
-            End Get
-        End Property
-        Public Function GetSimpleQuestionList() As Object Implements ITLListFileType.GetSimpleQuestionList
-            Return Nothing
-        End Function
-        Public Function GetExtendedQuestionList() As Object Implements ITLListFileType.GetExtendedQuestionList
-            Return Nothing
-        End Function
-        Public Function GetSimpleResultList() As Object Implements ITLListFileType.GetSimpleResultList
-            Return Nothing
-        End Function
-        Public Function GetExtendedRestultList() As Object Implements ITLListFileType.GetExtendedRestultList
-            Return Nothing
-        End Function
-        Public Sub WriteToFile(Location As String) Implements ITLListFileType.WriteToFile
-        End Sub
-        Public Sub WriteToFile(Location As String, IncludedQuestionIndices() As Integer) Implements ITLListFileType.WriteToFile
-        End Sub
-    End Class
+''' <summary>
+''' A file type that offers no extended questions.
+''' </summary>
+Public Class PlainFileType
+    Implements ITLListFileType
+    ' Not public, so the file-type loader cannot create it.
+    Friend Sub New()
+    End Sub
+    Public Sub Initialize(Location As String) Implements ITLListFileType.Initialize
+    End Sub
+    Public ReadOnly Property IsAdvancedFileType As Boolean Implements ITLListFileType.IsAdvancedFileType
+        Get
+            Return False
+        End Get
+    End Property
+    Public ReadOnly Property Extension As String Implements ITLListFileType.Extension
+        Get
+            Return "plain"
+        End Get
+    End Property
+    Public ReadOnly Property ApplicationName As String Implements ITLListFileType.ApplicationName
+        Get
+            Return ""
+        End Get
+    End Property
+    Public Function GetSimpleQuestionList() As Object Implements ITLListFileType.GetSimpleQuestionList
+        Return Nothing
+    End Function
+    Public Function GetExtendedQuestionList() As Object Implements ITLListFileType.GetExtendedQuestionList
+        Return Nothing
+    End Function
+    Public Function GetSimpleResultList() As Object Implements ITLListFileType.GetSimpleResultList
+        Return Nothing
+    End Function
+    Public Function GetExtendedRestultList() As Object Implements ITLListFileType.GetExtendedRestultList
+        Return Nothing
+    End Function
+    Public Sub WriteToFile(Location As String) Implements ITLListFileType.WriteToFile
+    End Sub
+    Public Sub WriteToFile(Location As String, IncludedQuestionIndices() As Integer) Implements ITLListFileType.WriteToFile
+    End Sub
 End Class

@@ -32,6 +32,10 @@ Public Class ProgramTests
                                          End Sub)
         main.mnuMainOverhoringen.PerformClick()
         Assert.True(main.Enabled)
+        ' Hidden, the dialog does not hold up the program's exit.
+        Dim exitClose As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+        GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Global.My.MyProject.Forms.dlgStartOverhoring, {exitClose})
+        Assert.False(exitClose.Cancel)
 
         Assert.False(Settings.FIRSTSTART)
         Using run As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")

@@ -54,6 +54,8 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
             settings.UseSettings = auto
 
             Dim result As DialogResult = settings.ShowDialog()
+            ' The choices stay readable through the properties once the window is released.
+            settings.Dispose()
 
             If result = DialogResult.OK Then
                 objHost.SetStatusText("Overhoringen verwijderen...")

@@ -224,6 +224,7 @@ Public Class SettingsDialog
     Private Sub btnOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptions.Click
         Dim objOptions As New OptionsDialog
         objOptions.ShowDialog()
+        objOptions.Dispose()
     End Sub
 
     Private Sub SettingsDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -62,6 +62,7 @@ Public Class Calendar
                 testlist.Add(TestNode)
             Next
         Catch ex As Exception
+            Throw
         End Try
         Return testlist
     End Function

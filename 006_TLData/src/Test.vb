@@ -119,8 +119,9 @@ Public Class Test
 
         Dim I As Integer = 0
         Dim Start As Integer, stop_ As Integer
-        ' Only a date more than StartTesting + 1 days before the test returns Nothing.
-        If hParts < 0 Then
+        ' A date before the first practice day, more than StartTesting days before the test,
+        ' returns Nothing.
+        If hParts < 1 Then
             ' Keine
             Return Nothing
         Else

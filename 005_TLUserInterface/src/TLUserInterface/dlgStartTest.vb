@@ -49,7 +49,7 @@ Public Class dlgStartTest
     Private Sub dlgStartTest_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' The form has no border, so an outline is drawn at its edges; Width - 1 and Height - 1
         ' keep the right and bottom lines inside the form.
-        Me.CreateGraphics.DrawRectangle(Pens.Black, 0, 0, Me.Width - 1, Me.Height - 1)
+        e.Graphics.DrawRectangle(Pens.Black, 0, 0, Me.Width - 1, Me.Height - 1)
 
     End Sub
 

@@ -30,10 +30,11 @@ Public Class dlgStartOverhoring
 
     ''' <summary>
     ''' This one instance is reused. Shown modally it is only hidden when it closes, which also gives
-    ''' the owner back; otherwise closing is cancelled and the form only hides.
+    ''' the owner back; otherwise a close by the user is cancelled and the form only hides, while
+    ''' the program's exit or a shutdown closes it.
     ''' </summary>
     Private Sub dlgStartOverhoring_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Me.Modal Then Exit Sub
+        If Me.Modal OrElse e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

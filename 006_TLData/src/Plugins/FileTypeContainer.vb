@@ -15,7 +15,7 @@ Public Class FileTypeContainer
 
     ''' <summary>
     ''' Each call appends to the shared list without clearing it, so calling twice registers every
-    ''' add-in twice. An add-in that cannot be created is added as Nothing.
+    ''' add-in twice. An add-in that cannot be created is left out.
     ''' </summary>
     Public Shared Sub InitFiletypes(FileTypesLocation As String)
         objAvailablePlugins = Nothing
@@ -24,7 +24,7 @@ Public Class FileTypeContainer
         If Not objAvailablePlugins Is Nothing Then
             For i As Integer = 0 To objAvailablePlugins.Length - 1
                 Dim objFiletype As ITLListFileType = CreateInstance(objAvailablePlugins(i))
-                lstFiletypes.Add(objFiletype)
+                If objFiletype IsNot Nothing Then lstFiletypes.Add(objFiletype)
             Next
         End If
     End Sub
