@@ -43,7 +43,7 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
     Private Sub RemoveTests(ByVal auto As Boolean)
         Dim settings As New SettingsDialog
         Dim tl As New TLData.TestList
-        Dim tl3 As New TLData.TestList
+        Dim testsToRemove As New TLData.TestList
 
         ' Without a host from Initialize, nothing is shown or removed.
         If objHost IsNot Nothing Then
@@ -64,14 +64,14 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
                 ' tl while For Each enumerates it would break the enumeration.
                 For Each test In tl
                     If ShouldDelete(test, settings) = True Then
-                        tl3.Add(test)
+                        testsToRemove.Add(test)
                     End If
                 Next
 
-                For Each test In tl3
+                For Each test In testsToRemove
                     tl.Remove(test)
                 Next
-                tl3 = Nothing
+                testsToRemove = Nothing
                 ' On failure the user gets the error message and the success message is skipped.
                 Try
                     objHost.SetTestList(tl)

@@ -51,10 +51,10 @@ Public Class ListFileType
         Dim FontQuestionName As XName = Ns.GetName("font_question")
         Dim FontAnswerName As XName = Ns.GetName("font_answer")
 
-        Dim X As XDocument = XDocument.Load(Location)
+        Dim Doc As XDocument = XDocument.Load(Location)
         ' Set only after Load succeeds, so a failed load keeps the earlier location.
         _Location = Location
-        With X.Root
+        With Doc.Root
             ' On a sequence these return the first match's attribute or value, or Nothing when
             ' there is none, so any field can be Nothing afterwards.
             _Encrypted = .Elements(MessageDataName).@encrypted

@@ -94,9 +94,9 @@ Public Class Test
         ' The add-in instance is shared through FileTypeContainer, so Initialize here replaces
         ' whatever file it held before.
         FileType.Initialize(_Path)
-        Dim a() As Integer = GetNumbers(FileType, [Date])
+        Dim QuestionIndices() As Integer = GetNumbers(FileType, [Date])
         Dim newFilePath As String = System.IO.Path.GetTempFileName & FileType.Extension
-        FileType.WriteToFile(newFilePath, a)
+        FileType.WriteToFile(newFilePath, QuestionIndices)
         Return newFilePath
     End Function
 
@@ -112,10 +112,10 @@ Public Class Test
         Return Nothing
     End Function
 
-    Private Function GetNumbers(ByVal FileType As ITLListFileType, ByVal _Date As Date) As Integer()
+    Private Function GetNumbers(ByVal FileType As ITLListFileType, ByVal [Date] As Date) As Integer()
         ' hParts counts practice days and is 1 on the first day of the window. Example:
         ' StartTesting 5 and a test on the 10th give 5 - 5 + 1 = 1 on the 5th and 5 on the 9th.
-        Dim hParts As Integer = _StartTesting - (Me._Date.Date - _Date.Date).Days + 1
+        Dim hParts As Integer = _StartTesting - (Me._Date.Date - [Date].Date).Days + 1
 
         Dim I As Integer = 0
         Dim Start As Integer, stop_ As Integer

@@ -290,22 +290,22 @@ Public Class frmMain
                 End If
             End With
         Else
-            Dim toevoegen As TLData.TestList
-            toevoegen = New TLData.TestList
-            toevoegen = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
+            Dim toetsenOpDag As TLData.TestList
+            toetsenOpDag = New TLData.TestList
+            toetsenOpDag = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
 
             ' Tests are matched on subject only, so every test that day with the selected subject
             ' is removed.
-            For Each i As TLData.Test In toevoegen
+            For Each i As TLData.Test In toetsenOpDag
                 If i.Subject = lstOverhoringen.SelectedItems(0).Text Then
                     Toetslijst.Remove(i)
                 End If
             Next
 
             lstOverhoringen.Items.Remove(lstOverhoringen.SelectedItems(0))
-            toevoegen = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
+            toetsenOpDag = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
             ' The bold mark goes only when no test is left on that day.
-            If toevoegen.Count = 0 Then
+            If toetsenOpDag.Count = 0 Then
                 clnCalendar.RemoveBoldedDate(clnCalendar.SelectionStart)
                 clnCalendar.UpdateBoldedDates()
             End If
