@@ -187,7 +187,7 @@ Public Class ExtendedQuestion
         ' casts the attribute straight back to the enum.
         Select Case objQuestionType
             Case TLCore.QuestionType.Normal
-                el = New XElement(answersname, New XAttribute(typename, "0"))
+                el = New XElement(answersname, New XAttribute(typename, CByte(TLCore.QuestionType.Normal)))
                 ' Iterates the extra-info keys, not lstAnswers, so an answer without a key is not
                 ' written.
                 el.Add(lstExtraAnswerInfo.Keys. _
@@ -197,14 +197,14 @@ Public Class ExtendedQuestion
                 el.Add(lstExtraAnswerInfo.Keys. _
                    Select(Function(index) New XElement(answername, New XAttribute(idname, index), New XAttribute(okname, lstExtraAnswerInfo.Item(index)), lstAnswers(index))))
             Case TLCore.QuestionType.Grammar
-                el = New XElement(answersname, New XAttribute(typename, "3"))
+                el = New XElement(answersname, New XAttribute(typename, CByte(TLCore.QuestionType.Grammar)))
                 el.Add(lstExtraAnswerInfo.Keys. _
                     Select(Function(index) New XElement(answername, New XAttribute(idname, index), New XAttribute(labelname, lstExtraAnswerInfo.Item(index)), lstAnswers(index))))
 
             Case TLCore.QuestionType.MapQuiz
                 ' Map position is stored as x and y attributes on the answers element, not per
                 ' answer.
-                el = New XElement(answersname, New XAttribute(typename, "4"), New XAttribute(xcoordname, objMapQuizLoc.X), New XAttribute(ycoordname, objMapQuizLoc.Y))
+                el = New XElement(answersname, New XAttribute(typename, CByte(TLCore.QuestionType.MapQuiz)), New XAttribute(xcoordname, objMapQuizLoc.X), New XAttribute(ycoordname, objMapQuizLoc.Y))
                 el.Add(lstExtraAnswerInfo.Keys. _
                     Select(Function(index) New XElement(answername, New XAttribute(idname, index), lstAnswers(index))))
             Case Else

@@ -27,13 +27,13 @@ Public Class dlgOptions
         ' Throws if the stored value falls outside 1 to 100, the control's range.
         nudStartTesting.Value = My.Settings.StartTesting
         Select Case My.Settings.TestType
-            Case 0
+            Case TestType.All
                 cmbTestType.Text = "Altijd alles"
                 cmbTestType.SelectedIndex = 0
-            Case 1
+            Case TestType.IncreasingParts
                 cmbTestType.Text = "Alles tot nu"
                 cmbTestType.SelectedIndex = 1
-            Case 2
+            Case TestType.EqualParts
                 cmbTestType.Text = "In stukjes"
                 cmbTestType.SelectedIndex = 2
         End Select
