@@ -42,7 +42,7 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
     ''' </summary>
     Private Sub RemoveTests(ByVal auto As Boolean)
         Dim settings As New SettingsDialog
-        Dim tl As New TLData.TestList
+        Dim tl As TLData.TestList
         Dim testsToRemove As New TLData.TestList
 
         ' Without a host from Initialize, nothing is shown or removed.
@@ -71,7 +71,6 @@ Public Class RemoveOldTestsPlugin : Implements TLPlugins.IPlugin
                 For Each test In testsToRemove
                     tl.Remove(test)
                 Next
-                testsToRemove = Nothing
                 ' On failure the user gets the error message and the success message is skipped.
                 Try
                     objHost.SetTestList(tl)

@@ -19,11 +19,9 @@ Public Class ExtendedQuestionList
         Dim itemsname As XName = ns.GetName("items")
         Dim itemname As XName = ns.GetName("item")
 
-        Dim re As ExtendedQuestion
         xdoc = XDocument.Load(Location)
         For Each xe As XElement In xdoc.Root.Elements(rootname).Elements(itemsname).Descendants(itemname)
-            re = New ExtendedQuestion(xe)
-            lstQuestions.Add(re)
+            lstQuestions.Add(New ExtendedQuestion(xe))
         Next
 
     End Sub
@@ -42,8 +40,7 @@ Public Class ExtendedQuestionList
         Dim itemlistname As XName = ns.GetName("items")
         ' Returns only the items element, without the root and message_data wrappers that
         ' Initialize looks for.
-        Dim tmp As New XElement(itemlistname, lstQuestions.Select(Function(question) question.ToXElement))
-        Return tmp
+        Return New XElement(itemlistname, lstQuestions.Select(Function(question) question.ToXElement))
     End Function
 
     ''' <summary>
@@ -55,7 +52,6 @@ Public Class ExtendedQuestionList
         Dim itemlistname As XName = ns.GetName("items")
         ' Nothing selects every question; indexes outside the list are left out.
         If Indices Is Nothing Then Return ToFileElement()
-        Dim tmp As New XElement(itemlistname, Indices.Where(Function(index) index >= 0 AndAlso index < lstQuestions.Count).Select(Function(index) lstQuestions(index).ToXElement))
-        Return tmp
+        Return New XElement(itemlistname, Indices.Where(Function(index) index >= 0 AndAlso index < lstQuestions.Count).Select(Function(index) lstQuestions(index).ToXElement))
     End Function
 End Class

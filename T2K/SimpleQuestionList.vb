@@ -18,13 +18,11 @@ Public Class SimpleQuestionList
         Dim itemsname As XName = ns.GetName("items")
         Dim itemname As XName = ns.GetName("item")
 
-        Dim re As SimpleQuestion
         xdoc = XDocument.Load(TestListLocation)
         ' The document root itself is not matched: message_data must be a child of the root. Items
         ' may sit at any depth under items.
         For Each xe As XElement In xdoc.Root.Elements(rootname).Elements(itemsname).Descendants(itemname)
-            re = New SimpleQuestion(xe)
-            lstQuestions.Add(re)
+            lstQuestions.Add(New SimpleQuestion(xe))
         Next
 
     End Sub

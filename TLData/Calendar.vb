@@ -1,9 +1,8 @@
 Public Class Calendar
 
     Public Shared Sub TestListToXml(ByVal location As String, ByVal testlist As TestList)
-        Dim testLocation As XDocument
         Dim document As XDocument
-        Dim root, child As XElement
+        Dim root As XElement
         Dim ns As XNamespace = ""
         Dim nsXml As XName = ns.GetName("teachlendar")
         Dim nsVersion As XName = ns.GetName("version")
@@ -31,13 +30,12 @@ Public Class Calendar
 
 
         document.Add(root)
-        testLocation = document
 
         If Not IO.File.Exists(location) Then
             Dim file As New IO.FileInfo(location)
             IO.Directory.CreateDirectory(file.DirectoryName)
         End If
-        testLocation.Save(location)
+        document.Save(location)
     End Sub
 
     Public Shared Function XmlToTestList(ByVal location As String) As TestList
@@ -55,15 +53,11 @@ Public Class Calendar
 
         Dim TestNode As Test
         Dim XTestList As XDocument
-        Try
-            XTestList = XDocument.Load(location)
-            For Each child As XElement In XTestList.Elements(nsXml).Elements(nsTests).Descendants(nsTest)
-                TestNode = New Test(child.Elements(nsDate).Value, child.Elements(nsSubject).Value, child.Elements(nsDescription).Value, child.Elements(nsStartTesting).Value, child.Elements(nsPath).Value, child.Elements(nsTestType).Value)
-                testlist.Add(TestNode)
-            Next
-        Catch ex As Exception
-            Throw
-        End Try
+        XTestList = XDocument.Load(location)
+        For Each child As XElement In XTestList.Elements(nsXml).Elements(nsTests).Descendants(nsTest)
+            TestNode = New Test(child.Elements(nsDate).Value, child.Elements(nsSubject).Value, child.Elements(nsDescription).Value, child.Elements(nsStartTesting).Value, child.Elements(nsPath).Value, child.Elements(nsTestType).Value)
+            testlist.Add(TestNode)
+        Next
         Return testlist
     End Function
 

@@ -23,10 +23,6 @@ Public Class ResultList
     ''' empty list.
     ''' </summary>
     Public Sub New(ResultListLocation As String)
-        Dim TmpHighestResult As Integer = 0
-        Dim TmpLatestResult As Integer = 0
-        Dim TmpLatestDate As DateTime = #1/1/1800#
-
         If File.Exists(ResultListLocation) Then
 
             Dim FileType As ITLListFileType = FileTypeContainer.GetITLListFileType(Path.GetExtension(ResultListLocation))

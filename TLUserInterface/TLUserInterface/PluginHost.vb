@@ -1,5 +1,4 @@
 Imports TLPlugins
-Imports System.Data.ConstraintException
 Namespace TLUserInterface
     ''' <summary>
     ''' Gives add-ons the main form's date, test list and status text through IHost.

@@ -84,8 +84,7 @@ Public Class frmMain
         With readXML
             Do While .Read
                 If .NodeType = Xml.XmlNodeType.Element Then
-                    Dim StrNaam As String = .Name
-                    Select Case StrNaam
+                    Select Case .Name
                         Case "vak"
                             vak = .ReadString()
                         Case "datum"
@@ -145,7 +144,7 @@ Public Class frmMain
             My.Settings.FIRSTSTART = False
         End If
 
-        Me.TopMost = CBool(My.Settings.AlwaysOnTop)
+        Me.TopMost = My.Settings.AlwaysOnTop
 
         ' On Vista the panel moves right and widens by 30 (183 to 213, 163 to 193), and the form
         ' grows by 60 wide and 7 high to fit.
@@ -290,9 +289,7 @@ Public Class frmMain
                 End If
             End With
         Else
-            Dim toetsenOpDag As TLData.TestList
-            toetsenOpDag = New TLData.TestList
-            toetsenOpDag = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
+            Dim toetsenOpDag As TLData.TestList = Toetslijst.GetTestsAtDate(clnCalendar.SelectionStart)
 
             ' Tests are matched on subject only, so every test that day with the selected subject
             ' is removed.
@@ -338,7 +335,7 @@ Public Class frmMain
         If dlgOptions.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.BackColor = My.Settings.BackColor
             'Indien de vensterstand is veranderd, wachten we (zoals de gebruiker weet)
-            Me.TopMost = CBool(My.Settings.AlwaysOnTop)
+            Me.TopMost = My.Settings.AlwaysOnTop
 
             Dim opac As Integer
             'Indien de doorzichtigheid *lager* is dan die uit de instellingen,
